@@ -1,0 +1,51 @@
+Partial Class galteVo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ATRT03AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ATRT03ACToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ATRT03AC8vToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ATRT03BToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ATRT03BATToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ATRT03Series2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ATRT03ASeries2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ATRT03BSeries2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT3500ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT7000ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT7500ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DigiTimerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT6500S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT7000S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT7500S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT8000ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccuOhmToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccuOhmOTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccuOhm200ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoOhmToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoOhm100S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoOhm200S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DMOM100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DMOM200ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DMOM100S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DMOM200S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HerculitoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EZCT2000AToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EZCT2000BToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem22 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem23 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem24 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IRM5000ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IRM5000WUmbilicalIRProbeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
