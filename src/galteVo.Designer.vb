@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class galteVo
     Inherits System.Windows.Forms.Form
 
@@ -48,4 +49,53 @@ Partial Class galteVo
     Friend WithEvents ToolStripMenuItem25 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents IRM5000ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents IRM5000WUmbilicalIRProbeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents ToolStripMenuItem29 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem31 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem30 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT3500S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem27 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DigiTimerS2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DigiTimerS2ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DigiTimerS2PCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DigiTimerS2PCToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT7000S3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CT8000S3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem28 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EZCT2000CPlusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IRM5000WNewerIRProbeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IRM5000SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IRM5000LToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IRM5000PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LTCAToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LTCA10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LTCA40ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem34 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MCCB250ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PCI600ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResistorEncoderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RFD200ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RFD200ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RFD200S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RFD200S3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem32 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TriPhaseTTRToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem33 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TRF250ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TRF250AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TRF250BToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem26 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TRM20ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TRM40ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TRM40340ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TRM40340ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VBTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VBT60ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VBT80ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VBT80PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WRMToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WRM10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WRM10PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WRM40ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rb9 As System.Windows.Forms.RadioButton
 End Class
