@@ -492,6 +492,7 @@ Partial Public Class galteVo
                 ' This is one of the two .aax loads, the only handlers that clear Prolog_47G. The
                 ' CT-7500 handler uses the same file and the same setting.
                 Prolog_47G = False
+                FastProlog = False
                 Send_232()
 
             End If
@@ -596,6 +597,7 @@ Partial Public Class galteVo
                 SerialPort1.BaudRate = 19200
                 ' Like the CT-7000, this .aax load sets Prolog_47G to False.
                 Prolog_47G = False
+                FastProlog = False
                 Send_232()
 
             End If

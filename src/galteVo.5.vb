@@ -31,6 +31,7 @@ Partial Public Class galteVo
             ' Prolog_47G is False only here and in the two IRM-5000W entries, whose prompts have
             ' the operator key 4 then 7 on the instrument. Every other model sets it True.
             Prolog_47G = False
+            FastProlog = False
             Send_232()
         End If
 
@@ -333,7 +334,7 @@ Partial Public Class galteVo
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Filter = "Code File |" & CodeFileName.ToUpper
         If (OpenFileDialog1.ShowDialog() = DialogResult.OK) AndAlso (OpenFileDialog1.FileName.Substring(OpenFileDialog1.FileName.Length - CodeFileName.Length).ToUpper = CodeFileName.ToUpper) Then
-            SerialPort1.BaudRate = 19200 : Prolog_47G = False
+            SerialPort1.BaudRate = 19200 : Prolog_47G = False : FastProlog = False
             Send_232()
         End If
     End Sub
@@ -354,7 +355,7 @@ Partial Public Class galteVo
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Filter = "Code File |" & CodeFileName.ToUpper
         If (OpenFileDialog1.ShowDialog() = DialogResult.OK) AndAlso (OpenFileDialog1.FileName.Substring(OpenFileDialog1.FileName.Length - CodeFileName.Length).ToUpper = CodeFileName.ToUpper) Then
-            SerialPort1.BaudRate = 19200 : Prolog_47G = False
+            SerialPort1.BaudRate = 19200 : Prolog_47G = False : FastProlog = False
             Send_232()
         End If
     End Sub

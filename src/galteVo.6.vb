@@ -280,6 +280,7 @@ Partial Public Class galteVo
                 SerialPort1.BaudRate = 19200
                 ' This is the only handler that runs at 19200 baud with Prolog_47G cleared.
                 Prolog_47G = False
+                FastProlog = False
                 Send_232()
             End If
         End If

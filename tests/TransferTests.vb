@@ -53,12 +53,21 @@ Public Class TransferTests
     <Fact>
     Public Sub NoPrologAsksTheSecondPromptThenSends()
         Using unit As New StandIn()
-            ' As the program starts; an echoed-prolog model run before leaves FastProlog set.
-            NorreVio.modGlobal.FastProlog = False
             Transfer(Function(f) f.DigiTimerToolStripMenuItem, CodeFile("digitime.aax", Lines), DialogResult.OK, DialogResult.OK)
             Assert.Equal(String.Concat(Lines), unit.Received())
             Assert.Equal(2, Ui.Prompts.Count)
             Assert.Equal({"Programming... ", "Program Complete!", "Ready"}, Statuses)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NoPrologAfterAnEchoedPrologModelStillAsksTheSecondPrompt()
+        Using unit As New StandIn()
+            Transfer(Function(f) f.TRM40ToolStripMenuItem, CodeFile("TRM_M.hex", Lines), DialogResult.OK)
+            Dim echoed = unit.Received()
+            Transfer(Function(f) f.DigiTimerToolStripMenuItem, CodeFile("digitime.aax", Lines), DialogResult.OK, DialogResult.OK)
+            Assert.Equal(2, Ui.Prompts.Count)
+            Assert.Equal(echoed & String.Concat(Lines), unit.Received())
         End Using
     End Sub
 
