@@ -1,5 +1,4 @@
 Imports System.IO.Ports
-Imports System.Text.RegularExpressions
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
