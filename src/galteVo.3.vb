@@ -299,7 +299,7 @@ Partial Public Class galteVo
         CodeFileName = "atrt01s2.hex"
         Message1 = "Power up the ATRT-01 Series 2 then IMMEDIATELY hit Enter (or click OK) on this computer"
         Message2 = "When prompted to TRANSFER MAIN CODE click OK."
-        ModelMsg = "01FFFF00FF02" & vbCrLf
+        ModelMsg = ":01FFFF00FF02" & vbCrLf
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Filter = "Code File |" & CodeFileName.ToUpper
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -348,7 +348,7 @@ Partial Public Class galteVo
         CodeFileName = "atrt01s2.hex"
         Message1 = "Power up the ATRT-01D-SCE Series 2 then IMMEDIATELY hit Enter (or click OK) on this computer"
         Message2 = "When prompted to TRANSFER MAIN CODE click OK."
-        ModelMsg = "01FFFF0045BC" & vbCrLf
+        ModelMsg = ":01FFFF0045BC" & vbCrLf
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Filter = "Code File |" & CodeFileName.ToUpper
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then

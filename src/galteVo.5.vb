@@ -351,7 +351,7 @@ Partial Public Class galteVo
         Message2 = "When prompted to Transfer Code, click OK"
         ' Same fields as the umbilical-probe record with data byte FF. Checksum: 01+FF+FF+00+FF =
         ' 2FE, low byte FE, 100-FE = 02.
-        ModelMsg = "01FFFF00FF02" & vbCrLf
+        ModelMsg = ":01FFFF00FF02" & vbCrLf
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Filter = "Code File |" & CodeFileName.ToUpper
         If (OpenFileDialog1.ShowDialog() = DialogResult.OK) AndAlso (OpenFileDialog1.FileName.Substring(OpenFileDialog1.FileName.Length - CodeFileName.Length).ToUpper = CodeFileName.ToUpper) Then

@@ -41,6 +41,17 @@ Public Class TransferTests
     End Sub
 
     <Fact>
+    Public Sub IntelModelRecordsStartWithTheirColon()
+        Dim body = String.Concat(Lines)
+        Using unit As New StandIn()
+            Transfer(Function(f) f.ToolStripMenuItem6, CodeFile("atrt01s2.hex", Lines), DialogResult.OK, DialogResult.OK)
+            Transfer(Function(f) f.ToolStripMenuItem9, CodeFile("atrt01s2.hex", Lines), DialogResult.OK, DialogResult.OK)
+            Transfer(Function(f) f.IRM5000WNewerIRProbeToolStripMenuItem, CodeFile("meg2.hex", Lines), DialogResult.OK, DialogResult.OK)
+            Assert.Equal("47G:01FFFF00FF02" & vbCrLf & body & "47G:01FFFF0045BC" & vbCrLf & body & ":01FFFF00FF02" & vbCrLf & body, unit.Received())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FastPrologWaitsForTheEchoesThenSends()
         Using unit As New StandIn()
             Transfer(Function(f) f.ATRT01S3ToolStripMenuItem1, CodeFile("ATRT01S3.hex", Lines), DialogResult.OK)
