@@ -86,6 +86,7 @@ Module modGlobal
                 galteVo.SerialPort1.Open()            ' Open Serial Port 
             Catch ex As Exception
                 MsgBox(galteVo.SerialPort1.PortName + " not available")
+                objReader.Close()
                 GoTo x1
             End Try
             galteVo.txtOut.Text = "Initiating Transfer"
@@ -229,6 +230,7 @@ x1:
                 galteVo.SerialPort1.Open()            ' Open Serial Port 
             Catch ex As Exception
                 MsgBox(galteVo.SerialPort1.PortName + " not available")
+                objReader.Close()
                 GoTo x2
             End Try
             wait(10)
@@ -296,7 +298,7 @@ x1:
                     ' wait.
                     For i = 1 To 600                    '  Connect 
                         Application.DoEvents()
-                        If XferAbort = True Then Exit For
+                        If XferAbort = True Then GoTo x0
                         Try
                             SerialInput = galteVo.SerialPort1.ReadChar().ToString
                             If SerialInput.Length > 0 Then
@@ -335,6 +337,7 @@ x1:
             ' which closes the port but skips the status and one-second pause.
             Response = MessageBox.Show(Message2, "Programming Instructions... ", MessageBoxButtons.OKCancel)
             If Response <> DialogResult.OK Then
+                objReader.Close()
                 GoTo x1
             End If
             galteVo.txtOut.Text = "Programming... "
