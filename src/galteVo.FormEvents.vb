@@ -96,7 +96,7 @@ Partial Public Class galteVo
         Application.DoEvents()
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPortOK.Click
+    Private Sub btnPortOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPortOK.Click
         gbComSelect.Visible = False
         If rb1.Checked Or rb2.Checked Or rb3.Checked Or rb4.Checked Or rb5.Checked Or rb6.Checked Or rb7.Checked Or rb8.Checked Or rb9.Checked Then
             txtOut.Text = "Ready"
@@ -127,7 +127,7 @@ Partial Public Class galteVo
         btnCancelXFER.Visible = False
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAccutran.Click
+    Private Sub mnuAccutran_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAccutran.Click
         CodeFileName = "Accu_m.hex"
         Message1 = "Power up the Accutran then IMMEDIATELY hit Enter (or click OK) on this computer"
         Message2 = "When prompted to transfer code by the AccuTran, click OK"
@@ -213,7 +213,7 @@ Partial Public Class galteVo
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         ' The ATRT-01, 01B, 01D, 01D-SCE and 01 10V all share atrt_01c.hex and differ only in the
         ' model record's data byte and checksum.
         CodeFileName = "atrt_01c.hex"
