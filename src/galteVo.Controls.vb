@@ -22,7 +22,7 @@ Partial Public Class galteVo
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents EZCT2000AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EZCTxxxxS2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents gbComSelect As System.Windows.Forms.GroupBox
     Friend WithEvents btnPortOK As System.Windows.Forms.Button
     ''' <summary>
@@ -44,7 +44,7 @@ Partial Public Class galteVo
     Friend WithEvents mnuAccutran As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuATO600 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ATO400ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ATO600ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ATO400PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ATO600ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ATO600PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem

@@ -74,7 +74,7 @@ Partial Class galteVo
     Friend WithEvents MCCB250ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PCI600ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ResistorEncoderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RFD200ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RFDxxxToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RFD200ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RFD200S2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RFD200S3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -87,8 +87,8 @@ Partial Class galteVo
     Friend WithEvents ToolStripMenuItem26 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TRM20ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TRM40ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TRM40340ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TRM40340ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TRM203ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TRM403ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VBTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VBT60ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VBT80ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

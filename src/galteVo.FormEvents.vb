@@ -165,7 +165,7 @@ Partial Public Class galteVo
         End If
     End Sub
 
-    Private Sub ATO600ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ATO600ToolStripMenuItem.Click
+    Private Sub ATO400PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ATO400PToolStripMenuItem.Click
         CodeFileName = "ato_600.hex"
         Message1 = "1) Power up the ATO-400P with the STOP key depressed" & Chr(13) & Chr(10) & "2) When prompted to START HANDSHAKE click OK"
         Message2 = "When Prompted to TRANSFER MAIN CODE, click OK"

@@ -508,11 +508,7 @@ Partial Public Class galteVo
         End If
     End Sub
 
-    ''' <summary>
-    ''' This method is wired to TRM40340ToolStripMenuItem. The Handles clause, not the method name,
-    ''' decides which menu item runs it.
-    ''' </summary>
-    Private Sub TRM203ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TRM40340ToolStripMenuItem.Click
+    Private Sub TRM203ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TRM203ToolStripMenuItem.Click
         CodeFileName = "TRM403_M.hex"
         Message1 = "Power up the TRM-203 with the Stop Key held down." + vbCrLf + "When prompted to START HANDSHAKE, click OK."
         Message2 = ""
@@ -532,7 +528,7 @@ Partial Public Class galteVo
         End If
     End Sub
 
-    Private Sub TRM403ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TRM40340ToolStripMenuItem1.Click
+    Private Sub TRM403ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TRM403ToolStripMenuItem.Click
         ' Shares TRM403_M.hex with the TRM-203 handler. The ModelMsg matches the one used for the
         ' TRM-40.
         CodeFileName = "TRM403_M.hex"

@@ -198,7 +198,7 @@ Partial Public Class galteVo
         End If
     End Sub
 
-    Private Sub EZCT2000AToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EZCT2000AToolStripMenuItem.Click
+    Private Sub EZCTxxxxS2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EZCTxxxxS2ToolStripMenuItem.Click
     End Sub
 
     Private Sub ToolStripMenuItem38_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem38.Click

@@ -19,7 +19,7 @@ Partial Public Class galteVo
         Me.mnuATO600 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem19 = New System.Windows.Forms.ToolStripMenuItem
         Me.ATO400ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ATO600ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ATO400PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ATO600ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ATO600PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ATRT01ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -97,7 +97,7 @@ Partial Public Class galteVo
         Me.CT7000S3ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CT8000S3ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem28 = New System.Windows.Forms.ToolStripMenuItem
-        Me.EZCT2000AToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EZCTxxxxS2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem21 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem22 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem23 = New System.Windows.Forms.ToolStripMenuItem
@@ -122,7 +122,7 @@ Partial Public Class galteVo
         Me.MCCB500DToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PCI600ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ResistorEncoderToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.RFD200ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RFDxxxToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RFD200ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.RFD200S2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RFD200S3ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -139,8 +139,8 @@ Partial Public Class galteVo
         Me.ToolStripMenuItem26 = New System.Windows.Forms.ToolStripMenuItem
         Me.TRM20ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TRM40ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TRM40340ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TRM40340ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.TRM203ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TRM403ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.VBTToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.VBT60ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem36 = New System.Windows.Forms.ToolStripMenuItem
@@ -212,7 +212,7 @@ Partial Public Class galteVo
         '
         'TransferCodeToolStripMenuItem
         '
-        Me.TransferCodeToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAccutran, Me.mnuATO600, Me.ATRT01ToolStripMenuItem, Me.ToolStripMenuItem10, Me.ToolStripMenuItem20, Me.ToolStripMenuItem12, Me.ToolStripMenuItem13, Me.ToolStripMenuItem14, Me.ToolStripMenuItem16, Me.ToolStripMenuItem28, Me.EZCT2000AToolStripMenuItem, Me.IRM5000ToolStripMenuItem, Me.LTCAToolStripMenuItem, Me.ToolStripMenuItem34, Me.PCI600ToolStripMenuItem, Me.ResistorEncoderToolStripMenuItem, Me.RFD200ToolStripMenuItem, Me.ToolStripMenuItem35, Me.ToolStripMenuItem32, Me.TriPhaseTTRToolStripMenuItem, Me.ToolStripMenuItem33, Me.ToolStripMenuItem26, Me.VBTToolStripMenuItem, Me.WRMToolStripMenuItem})
+        Me.TransferCodeToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAccutran, Me.mnuATO600, Me.ATRT01ToolStripMenuItem, Me.ToolStripMenuItem10, Me.ToolStripMenuItem20, Me.ToolStripMenuItem12, Me.ToolStripMenuItem13, Me.ToolStripMenuItem14, Me.ToolStripMenuItem16, Me.ToolStripMenuItem28, Me.EZCTxxxxS2ToolStripMenuItem, Me.IRM5000ToolStripMenuItem, Me.LTCAToolStripMenuItem, Me.ToolStripMenuItem34, Me.PCI600ToolStripMenuItem, Me.ResistorEncoderToolStripMenuItem, Me.RFDxxxToolStripMenuItem, Me.ToolStripMenuItem35, Me.ToolStripMenuItem32, Me.TriPhaseTTRToolStripMenuItem, Me.ToolStripMenuItem33, Me.ToolStripMenuItem26, Me.VBTToolStripMenuItem, Me.WRMToolStripMenuItem})
         Me.TransferCodeToolStripMenuItem.Name = "TransferCodeToolStripMenuItem"
         Me.TransferCodeToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.TransferCodeToolStripMenuItem.Text = "&Transfer Code"
@@ -225,7 +225,7 @@ Partial Public Class galteVo
         '
         'mnuATO600
         '
-        Me.mnuATO600.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem19, Me.ATO400ToolStripMenuItem, Me.ATO600ToolStripMenuItem, Me.ATO600ToolStripMenuItem1, Me.ATO600PToolStripMenuItem})
+        Me.mnuATO600.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem19, Me.ATO400ToolStripMenuItem, Me.ATO400PToolStripMenuItem, Me.ATO600ToolStripMenuItem1, Me.ATO600PToolStripMenuItem})
         Me.mnuATO600.Name = "mnuATO600"
         Me.mnuATO600.Size = New System.Drawing.Size(284, 22)
         Me.mnuATO600.Text = "ATO-250/400/600"
@@ -242,11 +242,11 @@ Partial Public Class galteVo
         Me.ATO400ToolStripMenuItem.Size = New System.Drawing.Size(126, 22)
         Me.ATO400ToolStripMenuItem.Text = "ATO-400"
         '
-        'ATO600ToolStripMenuItem
+        'ATO400PToolStripMenuItem
         '
-        Me.ATO600ToolStripMenuItem.Name = "ATO600ToolStripMenuItem"
-        Me.ATO600ToolStripMenuItem.Size = New System.Drawing.Size(126, 22)
-        Me.ATO600ToolStripMenuItem.Text = "AO-400P"
+        Me.ATO400PToolStripMenuItem.Name = "ATO400PToolStripMenuItem"
+        Me.ATO400PToolStripMenuItem.Size = New System.Drawing.Size(126, 22)
+        Me.ATO400PToolStripMenuItem.Text = "AO-400P"
         '
         'ATO600ToolStripMenuItem1
         '
@@ -714,12 +714,12 @@ Partial Public Class galteVo
         Me.ToolStripMenuItem28.Size = New System.Drawing.Size(284, 22)
         Me.ToolStripMenuItem28.Text = "CVT-765"
         '
-        'EZCT2000AToolStripMenuItem
+        'EZCTxxxxS2ToolStripMenuItem
         '
-        Me.EZCT2000AToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem21, Me.ToolStripMenuItem22, Me.ToolStripMenuItem23, Me.ToolStripMenuItem24, Me.ToolStripMenuItem25, Me.EZCT2000AToolStripMenuItem1, Me.EZCT2000BToolStripMenuItem1, Me.EZCT2000CPlusToolStripMenuItem, Me.EZCT2KAToolStripMenuItem})
-        Me.EZCT2000AToolStripMenuItem.Name = "EZCT2000AToolStripMenuItem"
-        Me.EZCT2000AToolStripMenuItem.Size = New System.Drawing.Size(284, 22)
-        Me.EZCT2000AToolStripMenuItem.Text = "EZCTxxxx / S2"
+        Me.EZCTxxxxS2ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem21, Me.ToolStripMenuItem22, Me.ToolStripMenuItem23, Me.ToolStripMenuItem24, Me.ToolStripMenuItem25, Me.EZCT2000AToolStripMenuItem1, Me.EZCT2000BToolStripMenuItem1, Me.EZCT2000CPlusToolStripMenuItem, Me.EZCT2KAToolStripMenuItem})
+        Me.EZCTxxxxS2ToolStripMenuItem.Name = "EZCTxxxxS2ToolStripMenuItem"
+        Me.EZCTxxxxS2ToolStripMenuItem.Size = New System.Drawing.Size(284, 22)
+        Me.EZCTxxxxS2ToolStripMenuItem.Text = "EZCTxxxx / S2"
         '
         'ToolStripMenuItem21
         '
@@ -868,12 +868,12 @@ Partial Public Class galteVo
         Me.ResistorEncoderToolStripMenuItem.Size = New System.Drawing.Size(284, 22)
         Me.ResistorEncoderToolStripMenuItem.Text = "Resistor Encoder"
         '
-        'RFD200ToolStripMenuItem
+        'RFDxxxToolStripMenuItem
         '
-        Me.RFD200ToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RFD200ToolStripMenuItem1, Me.RFD200S2ToolStripMenuItem, Me.RFD200S3ToolStripMenuItem, Me.RFD200FToolStripMenuItem})
-        Me.RFD200ToolStripMenuItem.Name = "RFD200ToolStripMenuItem"
-        Me.RFD200ToolStripMenuItem.Size = New System.Drawing.Size(284, 22)
-        Me.RFD200ToolStripMenuItem.Text = "RFD-xxx"
+        Me.RFDxxxToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RFD200ToolStripMenuItem1, Me.RFD200S2ToolStripMenuItem, Me.RFD200S3ToolStripMenuItem, Me.RFD200FToolStripMenuItem})
+        Me.RFDxxxToolStripMenuItem.Name = "RFDxxxToolStripMenuItem"
+        Me.RFDxxxToolStripMenuItem.Size = New System.Drawing.Size(284, 22)
+        Me.RFDxxxToolStripMenuItem.Text = "RFD-xxx"
         '
         'RFD200ToolStripMenuItem1
         '
@@ -956,7 +956,7 @@ Partial Public Class galteVo
         '
         'ToolStripMenuItem26
         '
-        Me.ToolStripMenuItem26.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TRM20ToolStripMenuItem, Me.TRM40ToolStripMenuItem, Me.TRM40340ToolStripMenuItem, Me.TRM40340ToolStripMenuItem1})
+        Me.ToolStripMenuItem26.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TRM20ToolStripMenuItem, Me.TRM40ToolStripMenuItem, Me.TRM203ToolStripMenuItem, Me.TRM403ToolStripMenuItem})
         Me.ToolStripMenuItem26.Name = "ToolStripMenuItem26"
         Me.ToolStripMenuItem26.Size = New System.Drawing.Size(284, 22)
         Me.ToolStripMenuItem26.Text = "TRM"
@@ -973,17 +973,17 @@ Partial Public Class galteVo
         Me.TRM40ToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
         Me.TRM40ToolStripMenuItem.Text = "TRM-40"
         '
-        'TRM40340ToolStripMenuItem
+        'TRM203ToolStripMenuItem
         '
-        Me.TRM40340ToolStripMenuItem.Name = "TRM40340ToolStripMenuItem"
-        Me.TRM40340ToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
-        Me.TRM40340ToolStripMenuItem.Text = "TRM-203"
+        Me.TRM203ToolStripMenuItem.Name = "TRM203ToolStripMenuItem"
+        Me.TRM203ToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
+        Me.TRM203ToolStripMenuItem.Text = "TRM-203"
         '
-        'TRM40340ToolStripMenuItem1
+        'TRM403ToolStripMenuItem
         '
-        Me.TRM40340ToolStripMenuItem1.Name = "TRM40340ToolStripMenuItem1"
-        Me.TRM40340ToolStripMenuItem1.Size = New System.Drawing.Size(122, 22)
-        Me.TRM40340ToolStripMenuItem1.Text = "TRM-403"
+        Me.TRM403ToolStripMenuItem.Name = "TRM403ToolStripMenuItem"
+        Me.TRM403ToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
+        Me.TRM403ToolStripMenuItem.Text = "TRM-403"
         '
         'VBTToolStripMenuItem
         '
