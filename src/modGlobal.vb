@@ -399,7 +399,7 @@ x2:
         galteVo.rb9.Checked = False
         ' An empty list leaves every button hidden, so a later send reports that no port is
         ' selected.
-        Dim PortList As [String]() = SerialPort.GetPortNames()
+        Dim PortList As String() = SerialPort.GetPortNames()
         If PortList.Length > 0 Then
             ' Array.Sort compares strings, so names ending in 10 sort before names ending in 2.
             ' Only the first nine names after sorting get a button.
